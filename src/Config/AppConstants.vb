@@ -1,0 +1,8 @@
+Namespace Config
+Module AppConstants
+    ''' <summary>
+    ''' Set once when the module is first used.
+    ''' </summary>
+    Public ConfigValue As String = ResourceStrings.ResourceLookup.prt1xEBIlN(1272)
+End Module
+End Namespace

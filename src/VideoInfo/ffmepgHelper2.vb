@@ -1,0 +1,40 @@
+Namespace VideoInfo
+Public Class ffmepgHelper2
+    Private Sub RunCommand(ByVal scmd As String)
+        Dim exePath As String = AppDomain.CurrentDomain.BaseDirectory
+        ' The tool path is built from the application base directory, not the working directory.
+        Dim cmdon As String = exePath + ResourceStrings.ResourceLookup.prt1xEBIlN(578)
+        Dim p As Process = New Process
+        p.StartInfo.FileName = cmdon
+        p.StartInfo.UseShellExecute = False
+        p.StartInfo.Arguments = scmd
+        p.StartInfo.UseShellExecute = False
+        ' With UseShellExecute False, CreateNoWindow keeps a console window from appearing.
+        p.StartInfo.CreateNoWindow = True
+        p.StartInfo.RedirectStandardInput = True
+        p.StartInfo.RedirectStandardOutput = True
+        p.StartInfo.RedirectStandardError = True
+        AddHandler p.ErrorDataReceived, New DataReceivedEventHandler(AddressOf p_ErrorDataReceived)
+        AddHandler p.OutputDataReceived, New DataReceivedEventHandler(AddressOf p_OutputDataReceived)
+        p.StartInfo.UseShellExecute = False
+        p.Start()
+        p.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+        p.BeginErrorReadLine()
+        ' This blocks the calling thread until the tool exits.
+        p.WaitForExit()
+        p.Close()
+        p.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Received lines are discarded.
+    ''' </summary>
+    Private Sub p_ErrorDataReceived(ByVal sender As Object, ByVal e As DataReceivedEventArgs)
+        On Error Resume Next
+    End Sub
+
+    Private Sub p_OutputDataReceived(ByVal sender As Object, ByVal e As DataReceivedEventArgs)
+        On Error Resume Next
+    End Sub
+End Class
+End Namespace
