@@ -1,5 +1,12 @@
 Namespace VideoInfo
 Public Class ffmepgHelper2
+    ''' <summary>
+    ''' Writes the frame of the video at the given time into the picture file.
+    ''' </summary>
+    Public Sub TakePicture(ByVal video As String, ByVal time As String, ByVal picture As String)
+        RunCommand("-ss " & time & " -i """ & video & """ -vframes 1 -y """ & picture & """")
+    End Sub
+
     Private Sub RunCommand(ByVal scmd As String)
         Dim exePath As String = AppDomain.CurrentDomain.BaseDirectory
         ' The tool path is built from the application base directory, not the working directory.
