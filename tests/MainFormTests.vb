@@ -35,6 +35,20 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub CaptureFinishesWhenToolFillsStandardOutput()
+        Dim tool As String = AppDomain.CurrentDomain.BaseDirectory & "578"
+        Dim saved As String = IO.File.ReadAllText(tool)
+        IO.File.WriteAllText(tool, "#!/bin/sh" & vbLf & "head -c 1000000 /dev/zero" & vbLf & "exec ffmpeg ""$@""" & vbLf)
+        Try
+            Dim pic As String = IO.Path.Combine(folder, "big.jpg")
+            Assert.True(Task.Run(Sub() Call New ffmepgHelper2().TakePicture(video, "00:00:01", pic)).Wait(30000))
+            Assert.True(IO.File.Exists(pic))
+        Finally
+            IO.File.WriteAllText(tool, saved)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CaptureByCountThenExportWritesCsv()
         form.rbCount.Checked = True
         form.numCount.Value = 2

@@ -34,8 +34,10 @@ Namespace ListViewExport
             Dim i As Integer
 
             For i = 0 To listView.Columns.Count - 1
-                ' Every column is added as String, and cells come back as trimmed text.
-                table.Columns.Add(listView.Columns(i).Text.Trim, GetType(String))
+                ' Every column is added as String, and cells come back as trimmed text. A header text
+                ' already taken gets a default column name and keeps the text as its caption.
+                Dim name As String = listView.Columns(i).Text.Trim
+                table.Columns.Add(If(table.Columns.Contains(name), "", name), GetType(String)).Caption = name
             Next
 
             Dim row As DataRow

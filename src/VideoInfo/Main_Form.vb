@@ -47,7 +47,7 @@ Public Class Main_Form
         Dim table As New DataTable
         ListViewDataTableMapper.FillDataTable(lvPics, table)
         Dim lines As New List(Of String)
-        lines.Add(String.Join(",", table.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)))
+        lines.Add(String.Join(",", table.Columns.Cast(Of DataColumn).Select(Function(c) c.Caption)))
         For Each row As DataRow In table.Rows
             lines.Add(String.Join(",", row.ItemArray))
         Next

@@ -27,6 +27,7 @@ Public Class ffmepgHelper2
         p.Start()
         p.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         p.BeginErrorReadLine()
+        p.BeginOutputReadLine()
         ' This blocks the calling thread until the tool exits.
         p.WaitForExit()
         p.Close()
