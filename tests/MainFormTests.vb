@@ -6,12 +6,12 @@ Public Class MainFormTests
     Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
     Private ReadOnly video As String = IO.Path.Combine(folder, "clip.mp4")
     Private ReadOnly form As New Main_Form
+    ' The test host's base directory has no trailing separator, so RunCommand looks for the
+    ' tool under the output folder's name followed by 578: it is copied there.
+    Private ReadOnly tool As String = AppDomain.CurrentDomain.BaseDirectory & "578"
 
     Public Sub New()
         IO.Directory.CreateDirectory(folder)
-        ' The test host's base directory has no trailing separator, so RunCommand looks for the
-        ' tool under the output folder's name followed by 578: it is copied there.
-        Dim tool As String = AppDomain.CurrentDomain.BaseDirectory & "578"
         If Not IO.File.Exists(tool) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "578"), tool)
         Process.Start("ffmpeg", "-loglevel error -f lavfi -i testsrc=duration=5:size=64x48:rate=10 """ & video & """").WaitForExit()
         form.Show()
@@ -36,7 +36,6 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub CaptureFinishesWhenToolFillsStandardOutput()
-        Dim tool As String = AppDomain.CurrentDomain.BaseDirectory & "578"
         Dim saved As String = IO.File.ReadAllText(tool)
         IO.File.WriteAllText(tool, "#!/bin/sh" & vbLf & "head -c 1000000 /dev/zero" & vbLf & "exec ffmpeg ""$@""" & vbLf)
         Try
