@@ -40,7 +40,7 @@ Public Class MainFormTests
         IO.File.WriteAllText(tool, "#!/bin/sh" & vbLf & "head -c 1000000 /dev/zero" & vbLf & "exec ffmpeg ""$@""" & vbLf)
         Try
             Dim pic As String = IO.Path.Combine(folder, "big.jpg")
-            Assert.True(Task.Run(Sub() Call New ffmepgHelper2().TakePicture(video, "00:00:01", pic)).Wait(30000))
+            Assert.True(Task.Run(Sub() Call New FfmpegHelper().TakePicture(video, "00:00:01", pic)).Wait(30000))
             Assert.True(IO.File.Exists(pic))
         Finally
             IO.File.WriteAllText(tool, saved)

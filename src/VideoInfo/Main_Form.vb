@@ -23,7 +23,7 @@ Public Class Main_Form
             mag = New timesMag(txtTotal.Text, para.count)
         End If
 
-        Dim helper As New ffmepgHelper2
+        Dim helper As New FfmpegHelper
         Dim table As New DataTable
         table.Columns.Add("Time")
         table.Columns.Add("Picture")

@@ -1,5 +1,5 @@
 Namespace VideoInfo
-Public Class ffmepgHelper2
+Public Class FfmpegHelper
     ''' <summary>
     ''' Writes the frame of the video at the given time into the picture file.
     ''' </summary>
