@@ -6,9 +6,5 @@ Namespace ResourceStrings
         Public Shared Function GetString(ByVal id As Integer) As String
             Return id.ToString
         End Function
-
-        Public Shared Function prt1xEBIlN(ByVal id As Integer) As String
-            Return GetString(id)
-        End Function
     End Class
 End Namespace

@@ -10,7 +10,7 @@ Public Class FfmpegHelper
     Private Sub RunCommand(ByVal scmd As String)
         Dim exePath As String = AppDomain.CurrentDomain.BaseDirectory
         ' The tool path is built from the application base directory, not the working directory.
-        Dim cmdon As String = exePath + ResourceStrings.ResourceLookup.prt1xEBIlN(578)
+        Dim cmdon As String = exePath + ResourceStrings.ResourceLookup.GetString(578)
         Dim p As Process = New Process
         p.StartInfo.FileName = cmdon
         p.StartInfo.UseShellExecute = False
