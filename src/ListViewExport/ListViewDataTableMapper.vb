@@ -9,7 +9,7 @@ Namespace ListViewExport
                 listView.Items.Clear()
                 listView.Columns.Clear()
                 For i = 0 To table.Columns.Count - 1
-                    listView.Columns.Add(table.Columns(i).Caption.ToString)
+                    listView.Columns.Add(table.Columns(i).Caption)
                 Next
 
                 For Each dr As DataRow In table.Rows

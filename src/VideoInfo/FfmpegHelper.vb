@@ -21,8 +21,8 @@ Public Class FfmpegHelper
         p.StartInfo.RedirectStandardInput = True
         p.StartInfo.RedirectStandardOutput = True
         p.StartInfo.RedirectStandardError = True
-        AddHandler p.ErrorDataReceived, New DataReceivedEventHandler(AddressOf p_ErrorDataReceived)
-        AddHandler p.OutputDataReceived, New DataReceivedEventHandler(AddressOf p_OutputDataReceived)
+        AddHandler p.ErrorDataReceived, AddressOf p_ErrorDataReceived
+        AddHandler p.OutputDataReceived, AddressOf p_OutputDataReceived
         p.StartInfo.UseShellExecute = False
         p.Start()
         p.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
