@@ -10,9 +10,9 @@ Public Class FfmpegHelper
     Private Sub RunCommand(ByVal scmd As String)
         Dim exePath As String = AppDomain.CurrentDomain.BaseDirectory
         ' The tool path is built from the application base directory, not the working directory.
-        Dim cmdon As String = exePath + ResourceStrings.ResourceLookup.GetString(578)
+        Dim toolPath As String = exePath + ResourceStrings.ResourceLookup.GetString(578)
         Dim p As Process = New Process
-        p.StartInfo.FileName = cmdon
+        p.StartInfo.FileName = toolPath
         p.StartInfo.UseShellExecute = False
         p.StartInfo.Arguments = scmd
         p.StartInfo.UseShellExecute = False
